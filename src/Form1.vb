@@ -117,6 +117,11 @@ Public Class Form1
         Me.SaveB.Visible = False
     End Sub
 
+    Private Sub Form1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        ' Form1_MouseMove places the window at the mouse position plus this offset.
+        mouseoffset = New Point(-e.X, -e.Y)
+    End Sub
+
     ''' <summary>
     ''' The form has no border, so dragging is done by handing Windows a WM_NCLBUTTONDOWN (&amp;HA1)
     ''' with HTCAPTION (2), as if the title bar were pressed; mouse capture must be released first
@@ -248,6 +253,7 @@ Public Class Form1
             Me.Label6.Text = "Position: 0:00"
             Me.Label7.Text = "Length: 0:00"
 
+            SelectedSong = Me.ListBox1.SelectedIndex
             PlaySong()
         End If
     End Sub
@@ -927,5 +933,70 @@ Public Class Form1
         PlayListLoaded = False
 
 
+    End Sub
+
+    Private Sub SongSelectionToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        OpenFileDialog1.FileName = ""
+        OpenFileDialog1.Filter = "MP3 Files (*.mp3)|*.mp3"
+        OpenFileDialog1.Multiselect = True
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+            For Each song As String In OpenFileDialog1.FileNames
+                AddSong(song)
+            Next
+        End If
+    End Sub
+
+    Private Sub OpenPlayListToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim openFiles As New OpenFileDialog
+        openFiles.Filter = "IconMP3 Playlist (*.mpc)|*.mpc"
+        If openFiles.ShowDialog() = DialogResult.OK Then
+            PlayListLocation = openFiles.FileName
+            LoadPlaylist()
+            PlayListLoaded = True
+            PlaylistChanged = False
+        End If
+        openFiles.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Fills both lists from the .mpc file at PlayListLocation, one path a line as
+    ''' Class1.SavethePlaylist writes it. A playlist file that is gone loads nothing.
+    ''' </summary>
+    Public Sub LoadPlaylist()
+        If Not System.IO.File.Exists(PlayListLocation) Then Exit Sub
+        ListBox1.Items.Clear()
+        Me.lv1.Items.Clear()
+        For Each song As String In System.IO.File.ReadAllLines(PlayListLocation)
+            AddSong(song)
+        Next
+        PlayList.Text = ReturnFile(PlayListLocation)
+    End Sub
+
+    ''' <summary>
+    ''' Adds every .mp3 in the folder and its subfolders; between files the window works, so
+    ''' Form2's Stop can set StopSearch, which ends the search.
+    ''' </summary>
+    Public Sub SearchDrive(ByVal path As String)
+        For Each song As String In System.IO.Directory.GetFiles(path, "*.mp3")
+            Application.DoEvents()
+            If StopSearch = True Then Exit Sub
+            AddSong(song)
+        Next
+        For Each folder As String In System.IO.Directory.GetDirectories(path)
+            If StopSearch = True Then Exit Sub
+            SearchDrive(folder)
+        Next
+    End Sub
+
+    ' The path goes to ListBox1 and its row (Track, Artist) to lv1, at the same index.
+    Private Sub AddSong(ByVal song As String)
+        ListBox1.Items.Add(song)
+        ID3v1.Filename = song
+        If ID3v1.TagExists = True Then
+            ID3v1.Refresh()
+            Me.lv1.Items.Add(ID3v1.Value(MP3ID3v1.FrameTypes.Title)).SubItems.Add(ID3v1.Value(MP3ID3v1.FrameTypes.Artist))
+        Else
+            Me.lv1.Items.Add(ReturnFile(song))
+        End If
     End Sub
 End Class
