@@ -8,31 +8,31 @@ Public Class Class1
 
     Public Sub Play()
         StopPlay()
-        mciSendString("open """ & Filename & """ type mpegvideo alias mp3", Nothing, 0, 0)
-        mciSendString("set mp3 time format milliseconds", Nothing, 0, 0)
-        mciSendString("play mp3", Nothing, 0, 0)
+        Send("open """ & Filename & """ type mpegvideo alias mp3")
+        Send("set mp3 time format milliseconds")
+        Send("play mp3")
     End Sub
 
     Public Sub Pause()
-        mciSendString("pause mp3", Nothing, 0, 0)
+        Send("pause mp3")
     End Sub
 
     Public Sub ResumePlay()
-        mciSendString("resume mp3", Nothing, 0, 0)
+        Send("resume mp3")
     End Sub
 
     Public Sub StopPlay()
-        mciSendString("stop mp3", Nothing, 0, 0)
-        mciSendString("close mp3", Nothing, 0, 0)
+        Send("stop mp3")
+        Send("close mp3")
     End Sub
 
     Public Sub ChangePosition(ByVal seconds As Integer)
-        mciSendString("play mp3 from " & seconds * 1000, Nothing, 0, 0)
+        Send("play mp3 from " & seconds * 1000)
     End Sub
 
     Public ReadOnly Property IsPlaying() As Boolean
         Get
-            Return Status("mode") = "playing"
+            Return Send("status mp3 mode") = "playing"
         End Get
     End Property
 
@@ -41,16 +41,16 @@ Public Class Class1
     ''' </summary>
     Public ReadOnly Property EndOfSong() As Boolean
         Get
-            Return Status("mode") = "stopped" AndAlso Val(Status("position")) >= Val(Status("length"))
+            Return Send("status mp3 mode") = "stopped" AndAlso Val(Send("status mp3 position")) >= Val(Send("status mp3 length"))
         End Get
     End Property
 
     Public Function GetPositioninSec() As Integer
-        Return Val(Status("position")) \ 1000
+        Return Val(Send("status mp3 position")) \ 1000
     End Function
 
     Public Function GetDurationInSec() As Integer
-        Return Val(Status("length")) \ 1000
+        Return Val(Send("status mp3 length")) \ 1000
     End Function
 
     Public Function GetFormatPosition() As String
@@ -72,9 +72,10 @@ Public Class Class1
         End Using
     End Sub
 
-    Private Function Status(ByVal item As String) As String
+    ' Returns the text MCI answers; on an error the buffer stays blank.
+    Private Function Send(ByVal command As String) As String
         Dim buffer As New String(" "c, 128)
-        mciSendString("status mp3 " & item, buffer, buffer.Length, 0)
+        mciSendString(command, buffer, buffer.Length, 0)
         Return buffer.Split(Chr(0))(0).Trim
     End Function
 
