@@ -616,6 +616,9 @@ Public Class Form1
         SaveB.Visible = False
         DirB.Visible = True
         FileB.Visible = True
+        ' Mono stacks a control shown the first time under the list; Windows keeps it on top.
+        DirB.BringToFront()
+        FileB.BringToFront()
     End Sub
     Private Sub FileB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileB.Click
         DirB.Visible = False
@@ -633,6 +636,9 @@ Public Class Form1
         FileB.Visible = False
         LoadB.Visible = True
         SaveB.Visible = True
+        ' Mono stacks a control shown the first time under the list; Windows keeps it on top.
+        LoadB.BringToFront()
+        SaveB.BringToFront()
     End Sub
     Private Sub LoadB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadB.Click
 
