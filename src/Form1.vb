@@ -874,7 +874,7 @@ Public Class Form1
 
         Else
             Dim idx = Me.lv1.SelectedIndices(0)
-            ' SelectedSong follows lv1 only here and in the skip methods.
+            ' SelectedSong follows lv1 only here, in the skip methods and at the end of a song.
             Me.SelectedSong = idx
         End If
     End Sub
