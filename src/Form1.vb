@@ -176,12 +176,13 @@ Public Class Form1
 
         If result = DialogResult.OK Then
             Vmp3.SavethePlaylist(saveFiles.FileName, Me.ListBox1)
+            PlayListLocation = saveFiles.FileName
+            Me.PlaylistChanged = False
+            Me.PlayListLoaded = True
         Else
             ' Cancelling keeps the list marked changed, so closing asks again.
             PlaylistChanged = True
         End If
-        ' Assigned whether or not the dialog was confirmed.
-        PlayListLocation = saveFiles.FileName
         i = Nothing
         result = Nothing
         saveFiles.Dispose()
@@ -649,10 +650,6 @@ Public Class Form1
         LoadB.Visible = False
         SaveB.Visible = False
         SavePlayListToolStripMenuItem.PerformClick()
-        ' Runs after the save handler, so this clears PlaylistChanged even when the dialog was
-        ' cancelled.
-        Me.PlaylistChanged = False
-        Me.PlayListLoaded = True
     End Sub
 
     Private Sub VolumeBar_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles VolumeBar.Scroll
@@ -717,7 +714,7 @@ Public Class Form1
     End Sub
 
     Private Sub RemoveSongToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RemoveSongToolStripMenuItem.Click
-        If SelectedSong < 0 Then
+        If SelectedSong < 0 OrElse SelectedSong >= Me.ListBox1.Items.Count Then
             Exit Sub
         Else
             ' Removed from both lists at the same index to keep them parallel.
@@ -726,7 +723,7 @@ Public Class Form1
             If SelectedSong >= 1 Then
                 Me.ListBox1.SelectedIndex = SelectedSong - 1
                 Me.lv1.Items(Me.ListBox1.SelectedIndex).Selected = True
-            Else
+            ElseIf Me.ListBox1.Items.Count > 0 Then
                 Me.ListBox1.SelectedIndex = 0
                 Me.lv1.Items(Me.ListBox1.SelectedIndex).Selected = True
             End If

@@ -142,13 +142,18 @@ Public Class PlayerTests
     End Sub
 
     <Fact>
-    Public Sub RemoveSongTakesTheRowOutOfBothLists()
+    Public Sub RemoveSongTakesTheRowOutOfBothListsDownToAnEmptyList()
         Dim folder = NewFolder()
         Using player = NewPlayer(WriteSong(folder, "one.mp3", 1), WriteSong(folder, "two.mp3", 1))
             player.SelectedSong = 0
             player.RemoveSongToolStripMenuItem.PerformClick()
             Assert.Equal({Path.Combine(folder, "two.mp3")}, player.ListBox1.Items.Cast(Of String))
             Assert.Equal("two.mp3", player.lv1.Items.Cast(Of ListViewItem).Single.Text)
+            ' The only row, then an empty list: the player keeps running with no rows.
+            player.RemoveSongToolStripMenuItem.PerformClick()
+            player.RemoveSongToolStripMenuItem.PerformClick()
+            Assert.Empty(player.ListBox1.Items)
+            Assert.Empty(player.lv1.Items)
         End Using
     End Sub
 
