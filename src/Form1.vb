@@ -788,7 +788,7 @@ Public Class Form1
         Me.DirB.Visible = False
         Me.FileB.Visible = False
 
-        FolderBrowserDialog1.ShowDialog()
+        If FolderBrowserDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
         ' An empty path means no folder was chosen.
         If Trim(FolderBrowserDialog1.SelectedPath) = "" Then Exit Sub

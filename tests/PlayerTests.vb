@@ -11,6 +11,15 @@ Public Class PlayerTests
             Dim rows = player.lv1.Items.Cast(Of ListViewItem).Select(Function(row) String.Join("|", row.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text)))
             Assert.Equal({"Title|Artist", "plain.mp3", "short.mp3"}, rows.OrderBy(Function(r) r, StringComparer.Ordinal))
             Assert.Equal(Path.Combine(folder, "sub", "plain.mp3"), player.ListBox1.Items(rows.ToList.IndexOf("plain.mp3")))
+            ' A cancelled folder dialog adds nothing, though it still holds the folder chosen before.
+            player.FolderBrowserDialog1.SelectedPath = folder
+            Dim cancel As New Timer With {.Interval = 500, .Enabled = True}
+            AddHandler cancel.Tick, Sub()
+                                        cancel.Stop()
+                                        Application.OpenForms.Cast(Of Form).Last(Function(f) f.Modal).DialogResult = DialogResult.Cancel
+                                    End Sub
+            Raise(player.DirB, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+            Assert.Equal(3, player.lv1.Items.Count)
         End Using
     End Sub
 
