@@ -34,6 +34,7 @@ Public Class Form1
         If Me.PlaylistChanged = True Then
             If MsgBox("The playlist has been changed do you want to save the changes ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 Me.SavePlayListToolStripMenuItem.PerformClick()
+                WriteRegistry()
                 NotifyIcon1.Visible = False
                 Application.Exit()
             Else
@@ -46,7 +47,7 @@ Public Class Form1
 
     ''' <summary>
     ''' FormClosing runs before FormClosed, so the registry receives the PlayListLocation held
-    ''' before the save prompt there.
+    ''' before the save prompt there; a save at that prompt writes the registry again.
     ''' </summary>
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         WriteRegistry()
@@ -60,8 +61,8 @@ Public Class Form1
         If procCount > 1 Then
             MessageBox.Show("Application Process is already open!", _
             "App.PreInstance Detected!", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            ' Application.Exit does not leave this handler; the steps below still run.
             Application.Exit()
+            Exit Sub
         End If
         If Me.Registered = True Then
             Me.RegNow.Visible = False
@@ -349,6 +350,8 @@ Public Class Form1
         Catch ex As Exception
             Dim rkCreate As Microsoft.Win32.RegistryKey
             rkCreate = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(gstrSubKey)
+            rkCreate.Close()
+            If rkSoftware IsNot Nothing Then rkSoftware.Close()
 
         End Try
 
