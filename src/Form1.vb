@@ -67,8 +67,6 @@ Public Class Form1
         If Me.Registered = True Then
             Me.RegNow.Visible = False
         End If
-        appName = Nothing
-        procCount = Nothing
 
         ' Must run before LoadPlaylist, which depends on PlayListLoaded and PlayListLocation read
         ' here.
@@ -161,11 +159,6 @@ Public Class Form1
 
     Private Sub SavePlayListToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SavePlayListToolStripMenuItem.Click
         Dim saveFiles As New SaveFileDialog
-        Dim FilesToSave As New Collection
-        Dim i As Integer = 0
-        For i = 0 To ListBox1.Items.Count - 1
-            FilesToSave.Add(ListBox1.Items(i))
-        Next
         ' The PlayList label text is offered as the file name only when the list has unsaved
         ' changes.
         If Me.PlaylistChanged = True Then
@@ -184,10 +177,7 @@ Public Class Form1
             ' Cancelling keeps the list marked changed, so closing asks again.
             PlaylistChanged = True
         End If
-        i = Nothing
-        result = Nothing
         saveFiles.Dispose()
-        FilesToSave = Nothing
 
     End Sub
 
